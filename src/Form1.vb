@@ -22,7 +22,7 @@ Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.Event
 
     sWebAdress = "http://forum.example/guild/"
 
-    System.Diagnostics.Process.Start(sWebAdress)
+    OpenWebPage(sWebAdress)
 End Sub
 
 Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -30,7 +30,7 @@ Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.Event
 
     sWebAdress = "http://homepage.example/guild/"
 
-    System.Diagnostics.Process.Start(sWebAdress)
+    OpenWebPage(sWebAdress)
 End Sub
 
 Private Sub TeamspeakToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TeamspeakToolStripMenuItem.Click
@@ -38,7 +38,7 @@ Private Sub TeamspeakToolStripMenuItem_Click(ByVal sender As System.Object, ByVa
 
     sWebAdress = "ftp://ftp.freenet.de/pub/4players/teamspeak.org/releases/ts2_client_rc2_2032.exe"
 
-    System.Diagnostics.Process.Start(sWebAdress)
+    OpenWebPage(sWebAdress)
 
 End Sub
 
@@ -47,7 +47,7 @@ Private Sub XFireGammersIMProgramToolStripMenuItem_Click(ByVal sender As System.
 
     sWebAdress = "http://media.xfire.com/xfire/client/xfsite/xfire_installer.exe"
 
-    System.Diagnostics.Process.Start(sWebAdress)
+    OpenWebPage(sWebAdress)
 End Sub
 
 Private Sub GuildWikiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GuildWikiToolStripMenuItem.Click
@@ -55,7 +55,7 @@ Private Sub GuildWikiToolStripMenuItem_Click(ByVal sender As System.Object, ByVa
 
     sWebAdress = "http://www.guildwiki.org"
 
-    System.Diagnostics.Process.Start(sWebAdress)
+    OpenWebPage(sWebAdress)
 End Sub
 
 Private Sub GuildWarsGuruToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GuildWarsGuruToolStripMenuItem.Click
@@ -63,7 +63,7 @@ Private Sub GuildWarsGuruToolStripMenuItem_Click(ByVal sender As System.Object, 
 
     sWebAdress = "http://www.guildwarsguru.com"
 
-    System.Diagnostics.Process.Start(sWebAdress)
+    OpenWebPage(sWebAdress)
 End Sub
 
 Private Sub GWOnlineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GWOnlineToolStripMenuItem.Click
@@ -71,7 +71,7 @@ Private Sub GWOnlineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal
 
     sWebAdress = "http://www.gwonline.net/"
 
-    System.Diagnostics.Process.Start(sWebAdress)
+    OpenWebPage(sWebAdress)
 
 End Sub
 
@@ -80,7 +80,7 @@ Private Sub GuildWarsOfficialWebsiteToolStripMenuItem_Click(ByVal sender As Syst
 
     sWebAdress = "http://www.guildwars.com"
 
-    System.Diagnostics.Process.Start(sWebAdress)
+    OpenWebPage(sWebAdress)
 
 End Sub
 Public Function GetWebPage(ByVal URL As String) As String
@@ -102,6 +102,13 @@ Public Function GetWebPage(ByVal URL As String) As String
     Return Result
 
     End Function
+    Private Sub OpenWebPage(ByVal URL As String)
+        Try
+            System.Diagnostics.Process.Start(URL)
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", URL)
+        End Try
+    End Sub
 Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 Label2.Text = GetWebPage("http://updates.example/announcements.txt")
 
@@ -126,7 +133,7 @@ Private Sub GWFreaksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal
 
     sWebAdress = "http://www.gwfreaks.com/download/character_builder.zip"
 
-    System.Diagnostics.Process.Start(sWebAdress)
+    OpenWebPage(sWebAdress)
 
 End Sub
 
@@ -149,7 +156,7 @@ End Sub
 
             Dim result As DialogResult = MessageBox.Show("An update is availible. Would you like to download it?", "New Update", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If result = Windows.Forms.DialogResult.Yes Then
-                System.Diagnostics.Process.Start("http://updates.example/setup.zip")
+                OpenWebPage("http://updates.example/setup.zip")
             Else
                 MessageBox.Show("Fine, be that way...   >_<", "Yeah, ok.", MessageBoxButtons.OK)
             End If
@@ -165,7 +172,7 @@ End Sub
         Else
             Using File As System.IO.StreamReader = System.IO.File.OpenText("C:\teamspeak.guild_manager.txt")
                 Dim str2 As String = File.ReadLine
-                System.Diagnostics.Process.Start(str2)
+                OpenWebPage(str2)
             End Using
 
         End If
@@ -191,7 +198,7 @@ End Sub
     End Sub
 
     Private Sub TheChasowsOfBalthazarForumsToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TheChasowsOfBalthazarForumsToolStripMenuItem.Click
-        System.Diagnostics.Process.Start("http://allyforum.example/")
+        OpenWebPage("http://allyforum.example/")
     End Sub
 
     Private Sub HeraldsOfPainWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeraldsOfPainWebsiteToolStripMenuItem.Click
@@ -199,7 +206,7 @@ End Sub
 
         sWebAdress = "http://allysite.example/"
 
-        System.Diagnostics.Process.Start(sWebAdress)
+        OpenWebPage(sWebAdress)
 
     End Sub
 
