@@ -110,7 +110,11 @@ Public Function GetWebPage(ByVal URL As String) As String
         End Try
     End Sub
 Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+Try
 Label2.Text = GetWebPage("http://updates.example/announcements.txt")
+Catch ex As System.Net.WebException
+Label2.Text = ex.Message
+End Try
 
 If Not System.IO.File.Exists("C:\guild_wars.guild_manager.txt") Then
 
@@ -150,17 +154,21 @@ End Sub
         gmversion = 1.6
         'This is where the magic begins. This is what determines if the set version you just created matches the version in the text file.
 
-        If CDbl(gmversion) = CDbl(GetWebPage("http://updates.example/update.txt")) Then
-            MessageBox.Show("You have the latest version of the Guild Manager", " ", MessageBoxButtons.OK)
-        Else
-
-            Dim result As DialogResult = MessageBox.Show("An update is availible. Would you like to download it?", "New Update", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-            If result = Windows.Forms.DialogResult.Yes Then
-                OpenWebPage("http://updates.example/setup.zip")
+        Try
+            If CDbl(gmversion) = Double.Parse(GetWebPage("http://updates.example/update.txt"), Globalization.CultureInfo.InvariantCulture) Then
+                MessageBox.Show("You have the latest version of the Guild Manager", " ", MessageBoxButtons.OK)
             Else
-                MessageBox.Show("Fine, be that way...   >_<", "Yeah, ok.", MessageBoxButtons.OK)
+
+                Dim result As DialogResult = MessageBox.Show("An update is availible. Would you like to download it?", "New Update", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                If result = Windows.Forms.DialogResult.Yes Then
+                    OpenWebPage("http://updates.example/setup.zip")
+                Else
+                    MessageBox.Show("Fine, be that way...   >_<", "Yeah, ok.", MessageBoxButtons.OK)
+                End If
             End If
-        End If
+        Catch ex As System.Net.WebException
+            MessageBox.Show(ex.Message, "Check for updates", MessageBoxButtons.OK)
+        End Try
 
     End Sub
 

@@ -130,6 +130,30 @@ Public Class Form1Tests
     Public Sub CheckForUpdates_SaysTheLatestVersion_WhenTheServerHas16()
         Dim main As Form1 = ShowMain()
         Assert.Equal({" "}, Answering(AddressOf main.Button7.PerformClick, DialogResult.OK))
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Equal({" "}, Answering(AddressOf main.Button7.PerformClick, DialogResult.OK))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StartAndCheckForUpdates_SayWhy_WhenTheUpdateServerIsUnreachable()
+        Dim proxy As System.Net.IWebProxy = System.Net.WebRequest.DefaultWebProxy
+        Dim closed As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
+        closed.Start()
+        System.Net.WebRequest.DefaultWebProxy = New System.Net.WebProxy("127.0.0.1", CType(closed.LocalEndpoint, System.Net.IPEndPoint).Port)
+        closed.Stop()
+        Try
+            Dim main As Form1 = ShowMain()
+            Assert.NotEmpty(main.Label2.Text)
+            Assert.Single(Application.OpenForms.OfType(Of Form2)())
+            Assert.Equal({"Check for updates"}, Answering(AddressOf main.Button7.PerformClick, DialogResult.OK))
+        Finally
+            System.Net.WebRequest.DefaultWebProxy = proxy
+        End Try
     End Sub
 
     <Fact>
