@@ -195,14 +195,14 @@ End Sub
             Using File As System.IO.StreamReader = System.IO.File.OpenText("C:\guild_wars.guild_manager.txt")
                 Dim str2 As String = File.ReadLine
                 File.Close()
-                Shell(str2, 2)
+                Shell(str2, AppWinStyle.MinimizedFocus)
             End Using
 
         End If
     End Sub
 
     Private Sub LaunchGWFreaksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LaunchGWFreaksToolStripMenuItem.Click
-        Shell("C:\Program Files\GWFreaks\GWFreaks.exe", 2)
+        Shell("C:\Program Files\GWFreaks\GWFreaks.exe", AppWinStyle.MinimizedFocus)
     End Sub
 
     Private Sub TheChasowsOfBalthazarForumsToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TheChasowsOfBalthazarForumsToolStripMenuItem.Click
