@@ -23,9 +23,9 @@ Partial Class Form1
         Me.Button2 = New System.Windows.Forms.Button
         Me.Button3 = New System.Windows.Forms.Button
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
-        Me.LaunchTeamspeakToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.LaunchTeamspeakToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.LaunchApplicationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LaunchGuildWarsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.LaunchTeamSpeakToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LaunchGWFreaksToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TheChasowsOfBalthazarForumsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -72,33 +72,33 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LaunchTeamspeakToolStripMenuItem, Me.AToolStripMenuItem, Me.OtherLinksToolStripMenuItem, Me.DownloadsToolStripMenuItem, Me.AboutTheGuildManagerToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LaunchApplicationToolStripMenuItem, Me.AToolStripMenuItem, Me.OtherLinksToolStripMenuItem, Me.DownloadsToolStripMenuItem, Me.AboutTheGuildManagerToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(541, 24)
         Me.MenuStrip1.TabIndex = 8
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'LaunchTeamspeakToolStripMenuItem
+        'LaunchApplicationToolStripMenuItem
         '
-        Me.LaunchTeamspeakToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LaunchTeamspeakToolStripMenuItem1, Me.LaunchGuildWarsToolStripMenuItem, Me.LaunchGWFreaksToolStripMenuItem})
-        Me.LaunchTeamspeakToolStripMenuItem.Name = "LaunchTeamspeakToolStripMenuItem"
-        Me.LaunchTeamspeakToolStripMenuItem.Size = New System.Drawing.Size(108, 20)
-        Me.LaunchTeamspeakToolStripMenuItem.Text = "Launch Application"
-        '
-        'LaunchTeamspeakToolStripMenuItem1
-        '
-        Me.LaunchTeamspeakToolStripMenuItem1.Name = "LaunchTeamspeakToolStripMenuItem1"
-        Me.LaunchTeamspeakToolStripMenuItem1.Size = New System.Drawing.Size(177, 22)
-        Me.LaunchTeamspeakToolStripMenuItem1.Text = "Launch Guild Wars"
+        Me.LaunchApplicationToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LaunchGuildWarsToolStripMenuItem, Me.LaunchTeamSpeakToolStripMenuItem, Me.LaunchGWFreaksToolStripMenuItem})
+        Me.LaunchApplicationToolStripMenuItem.Name = "LaunchApplicationToolStripMenuItem"
+        Me.LaunchApplicationToolStripMenuItem.Size = New System.Drawing.Size(108, 20)
+        Me.LaunchApplicationToolStripMenuItem.Text = "Launch Application"
         '
         'LaunchGuildWarsToolStripMenuItem
         '
-        Me.LaunchGuildWarsToolStripMenuItem.Enabled = False
         Me.LaunchGuildWarsToolStripMenuItem.Name = "LaunchGuildWarsToolStripMenuItem"
         Me.LaunchGuildWarsToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
-        Me.LaunchGuildWarsToolStripMenuItem.Text = "Launch TeamSpeak"
-        Me.LaunchGuildWarsToolStripMenuItem.Visible = False
+        Me.LaunchGuildWarsToolStripMenuItem.Text = "Launch Guild Wars"
+        '
+        'LaunchTeamSpeakToolStripMenuItem
+        '
+        Me.LaunchTeamSpeakToolStripMenuItem.Enabled = False
+        Me.LaunchTeamSpeakToolStripMenuItem.Name = "LaunchTeamSpeakToolStripMenuItem"
+        Me.LaunchTeamSpeakToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.LaunchTeamSpeakToolStripMenuItem.Text = "Launch TeamSpeak"
+        Me.LaunchTeamSpeakToolStripMenuItem.Visible = False
         '
         'LaunchGWFreaksToolStripMenuItem
         '
@@ -268,11 +268,11 @@ Partial Class Form1
     Friend WithEvents GuildWarsOfficialWebsiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents GWFreaksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LaunchTeamspeakToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LaunchApplicationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents Button7 As System.Windows.Forms.Button
-    Friend WithEvents LaunchTeamspeakToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LaunchGuildWarsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LaunchTeamSpeakToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LaunchGWFreaksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TheChasowsOfBalthazarForumsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

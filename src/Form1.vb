@@ -122,8 +122,8 @@ Form2.Show()
 End If
 
     If System.IO.File.Exists("C:\Program Files\Teamspeak2_RC2\TeamSpeak.exe") = True Then
-        LaunchGuildWarsToolStripMenuItem.Visible = True
-        LaunchGuildWarsToolStripMenuItem.Enabled = True
+        LaunchTeamSpeakToolStripMenuItem.Visible = True
+        LaunchTeamSpeakToolStripMenuItem.Enabled = True
     End If
 
     If System.IO.File.Exists("C:\Program Files\GWFreaks\GWFreaks.exe") = True Then
@@ -172,7 +172,7 @@ End Sub
 
     End Sub
 
-    Private Sub LaunchGuildWarsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LaunchGuildWarsToolStripMenuItem.Click
+    Private Sub LaunchTeamSpeakToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LaunchTeamSpeakToolStripMenuItem.Click
         If Not System.IO.File.Exists("C:\teamspeak.guild_manager.txt") Then
 
             Form4.Show()
@@ -187,7 +187,7 @@ End Sub
 
     End Sub
 
-    Private Sub LaunchTeamspeakToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LaunchTeamspeakToolStripMenuItem1.Click
+    Private Sub LaunchGuildWarsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LaunchGuildWarsToolStripMenuItem.Click
         If Not System.IO.File.Exists("C:\guild_wars.guild_manager.txt") Then
             Shell("C:\Program Files\Guild Wars\Gw.exe", AppWinStyle.MinimizedFocus)
 

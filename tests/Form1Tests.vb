@@ -73,7 +73,7 @@ Public Class Form1Tests
         Dim main As Form1 = ShowMain()
         Assert.Equal("Guild meeting on Saturday", main.Label2.Text)
         Assert.Single(Application.OpenForms.OfType(Of Form2)())
-        Assert.False(main.LaunchGuildWarsToolStripMenuItem.Available)
+        Assert.False(main.LaunchTeamSpeakToolStripMenuItem.Available)
         Assert.False(main.LaunchGWFreaksToolStripMenuItem.Available)
     End Sub
 
@@ -81,7 +81,7 @@ Public Class Form1Tests
     Public Sub LaunchGuildWars_RunsGwExe_ThenTheCommandLineThatTheSetupSaved()
         Lay("Guild Wars\Gw.exe")
         Dim main As Form1 = ShowMain()
-        main.LaunchTeamspeakToolStripMenuItem1.PerformClick()
+        main.LaunchGuildWarsToolStripMenuItem.PerformClick()
         Assert.Equal({"Gw.exe"}, Launched(1))
         Dim setup As Form2 = Application.OpenForms.OfType(Of Form2)().Single()
         setup.TextBox1.Text = "member@guild.example"
@@ -89,7 +89,7 @@ Public Class Form1Tests
         setup.TextBox3.Text = "Fende Tia"
         setup.Button1.PerformClick()
         Assert.True(setup.IsDisposed)
-        main.LaunchTeamspeakToolStripMenuItem1.PerformClick()
+        main.LaunchGuildWarsToolStripMenuItem.PerformClick()
         Assert.Equal({"Gw.exe", "Gw.exe", "-email", "member@guild.example", "-password", "s3cret pw", "-character", "Fende Tia"}, Launched(8))
     End Sub
 
@@ -97,14 +97,14 @@ Public Class Form1Tests
     Public Sub LaunchTeamSpeak_OpensTheSetup_ThenTheAddressThatItSaved()
         Lay("Teamspeak2_RC2\TeamSpeak.exe")
         Dim main As Form1 = ShowMain()
-        Assert.True(main.LaunchGuildWarsToolStripMenuItem.Available)
-        main.LaunchGuildWarsToolStripMenuItem.PerformClick()
+        Assert.True(main.LaunchTeamSpeakToolStripMenuItem.Available)
+        main.LaunchTeamSpeakToolStripMenuItem.PerformClick()
         Dim setup As Form4 = Application.OpenForms.OfType(Of Form4)().Single()
         setup.TextBox1.Text = "ts.guild.example:8767"
         setup.TextBox2.Text = "FendeTia"
         setup.Button1.PerformClick()
         Assert.True(setup.IsDisposed)
-        main.LaunchGuildWarsToolStripMenuItem.PerformClick()
+        main.LaunchTeamSpeakToolStripMenuItem.PerformClick()
         Assert.Equal({"teamspeak://ts.guild.example:8767/nickname=FendeTia"}, Launched(1))
     End Sub
 
