@@ -9,9 +9,9 @@ If Not System.IO.File.Exists("C:\guild_wars.guild_manager.txt") Then
 
 Else
     Using File As System.IO.StreamReader = System.IO.File.OpenText("C:\guild_wars.guild_manager.txt")
-        Dim str2 As String = File.ReadLine
+        Dim commandLine As String = File.ReadLine
         File.Close()
-        Shell(str2, AppWinStyle.MinimizedFocus)
+        Shell(commandLine, AppWinStyle.MinimizedFocus)
     End Using
 
 End If
@@ -179,8 +179,8 @@ End Sub
 
         Else
             Using File As System.IO.StreamReader = System.IO.File.OpenText("C:\teamspeak.guild_manager.txt")
-                Dim str2 As String = File.ReadLine
-                OpenWebPage(str2)
+                Dim address As String = File.ReadLine
+                OpenWebPage(address)
             End Using
 
         End If
@@ -193,9 +193,9 @@ End Sub
 
         Else
             Using File As System.IO.StreamReader = System.IO.File.OpenText("C:\guild_wars.guild_manager.txt")
-                Dim str2 As String = File.ReadLine
+                Dim commandLine As String = File.ReadLine
                 File.Close()
-                Shell(str2, AppWinStyle.MinimizedFocus)
+                Shell(commandLine, AppWinStyle.MinimizedFocus)
             End Using
 
         End If
